@@ -1,0 +1,26 @@
+#!/bin/bash
+# bash tsconfig.sh        builds the program, lays out its app folder (build/app) and starts it there.
+# bash tsconfig.sh test   builds and runs the tests.
+set -e
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+# The program's update check goes through this proxy, which by default points at this machine,
+# where nothing answers.
+run() {
+    export http_proxy=${TSCONFIG_PROXY:-http://127.0.0.1:9}
+    # The browser's stand-in (stubs/tools.sh) comes first on the PATH.
+    export PATH="$PWD/browser:$PATH"
+    if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a -s "-screen 0 1024x768x24" "$@"; fi
+}
+if [ "$1" = test ]; then
+    dotnet build tests/tsconfig.Tests.vbproj -nologo -v q -o build/tests
+    bash stubs/layout.sh build/tests
+    runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+    cd build/tests
+    run mono "$runner" tsconfig.Tests.dll -noshadow -parallel none
+else
+    dotnet build src/tsconfig.vbproj -nologo -v q -o build/app
+    bash stubs/layout.sh build/app
+    cd build/app
+    run mono tsconfig.exe
+fi
