@@ -243,15 +243,9 @@ Partial Public Class frmWizard
         Shell("""" & strAppdir & "\diskwrite\DiskWrite.exe"" """ & strAppdir & "\data\netboot.img""", AppWinStyle.NormalFocus)
     End Sub
 
-    Private Sub radGraphThisDriver_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radGraphThisDriver.CheckedChanged
+    Private Sub radThisDriver_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radGraphThisDriver.CheckedChanged, radNetThisDriver.CheckedChanged, radSndThisDriver.CheckedChanged
         cboGraphThisDriver.Enabled = radGraphThisDriver.Checked
-    End Sub
-
-    Private Sub radNetThisDriver_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radNetThisDriver.CheckedChanged
         cboNetThisDriver.Enabled = radNetThisDriver.Checked
-    End Sub
-
-    Private Sub radSndThisDriver_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radSndThisDriver.CheckedChanged
         cboSndThisDriver.Enabled = radSndThisDriver.Checked
     End Sub
 

@@ -2,6 +2,11 @@ Imports System.Net
 Imports System.Net.Sockets
 
 Public Class MainWindowTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ClearSettings()
+    End Sub
 
     <Fact>
     Public Sub StartTakesTheAppFolderFromTheRegistryElseTheStartupFolder()

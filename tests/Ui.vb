@@ -13,12 +13,7 @@ Friend Module Ui
     ''' the installer leaves them.
     ''' </summary>
     Friend Sub ResetSettings(ByVal ParamArray values() As Object)
-        For Each leftover As Form In OpenForms()
-            leftover.Dispose()
-        Next
-        Registry.LocalMachine.DeleteSubKeyTree(ConfigKey, False)
-        Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TFTPD32", False)
-        Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Services\TS TFTP").DeleteValue("Status", False)
+        ClearSettings()
         Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey(ConfigKey)
         key.SetValue("appdir", AppFolder)
         For i As Integer = 0 To values.Length - 1 Step 2
@@ -29,6 +24,18 @@ Friend Module Ui
         For Each leftover As String In {"A.img", "browser.log", "TFTP_root\client"}
             File.Delete(Path.Combine(AppFolder, leftover))
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Closes the forms and removes the settings that a test leaves.
+    ''' </summary>
+    Friend Sub ClearSettings()
+        For Each leftover As Form In OpenForms()
+            leftover.Dispose()
+        Next
+        Registry.LocalMachine.DeleteSubKeyTree(ConfigKey, False)
+        Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\TFTPD32", False)
+        Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Services\TS TFTP").DeleteValue("Status", False)
     End Sub
 
     ''' <summary>The main window as the program starts it, without the update check.</summary>

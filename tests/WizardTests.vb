@@ -3,6 +3,11 @@ Imports System.Net.NetworkInformation
 Imports System.ServiceProcess
 
 Public Class WizardTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ClearSettings()
+    End Sub
 
     ''' <summary>
     ''' Lists the client's file system (the squashfs initrd inside an NBI or ISO image) and prints
