@@ -15,7 +15,7 @@ run() {
 if [ "$1" = test ]; then
     dotnet build tests/tsconfig.Tests.vbproj -nologo -v q -o build/tests
     bash stubs/layout.sh build/tests
-    runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+    runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
     cd build/tests
     run mono "$runner" tsconfig.Tests.dll -noshadow -parallel none
 else
