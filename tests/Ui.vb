@@ -9,8 +9,7 @@ Friend Module Ui
     Friend Const ConfigKey As String = "SOFTWARE\PelmeNia\ts-config"
 
     ''' <summary>
-    ''' Starts from no stored settings, or from the given ones, with the folder and boot service as
-    ''' the installer leaves them.
+    ''' Starts from the settings the installer leaves (appdir), and the given ones, in the app folder.
     ''' </summary>
     Friend Sub ResetSettings(ByVal ParamArray values() As Object)
         ClearSettings()
