@@ -17,7 +17,7 @@ if [ "$1" = test ]; then
     bash stubs/layout.sh build/tests
     runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
     cd build/tests
-    run mono "$runner" tsconfig.Tests.dll -noshadow -parallel none
+    run mono "$runner" tsconfig.Tests.exe -noshadow -parallel none
 else
     dotnet build src/tsconfig.vbproj -nologo -v q -o build/app
     bash stubs/layout.sh build/app

@@ -108,6 +108,25 @@ Public Class MainWindowTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Run by ExitAndCloseEndTheProgram in a process of its own: clicks File > Exit, or Close.
+    ''' </summary>
+    Public Shared Function Main(ByVal args() As String) As Integer
+        ResetSettings()
+        Dim window As frmMain = StartMain()
+        If args(0) = "Close" Then window.btnClose.PerformClick() Else window.mstFileExit.PerformClick()
+        Return 1
+    End Function
+
+    <Fact>
+    Public Sub ExitAndCloseEndTheProgram()
+        For Each command As String In {"Exit", "Close"}
+            Dim program As Process = Process.Start(New ProcessStartInfo("mono", """" & GetType(MainWindowTests).Assembly.Location & """ " & command) With {.UseShellExecute = False})
+            Assert.True(program.WaitForExit(30000))
+            Assert.Equal(0, program.ExitCode)
+        Next
+    End Sub
+
     <Fact>
     Public Sub AboutShowsTheVersion()
         ResetSettings()
