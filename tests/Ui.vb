@@ -39,9 +39,8 @@ Friend Module Ui
 
     ''' <summary>The main window as the program starts it, without the update check.</summary>
     Friend Function StartMain() As frmMain
-        If Registry.LocalMachine.CreateSubKey(ConfigKey).GetValue("CheckUpdate") Is Nothing Then
-            Registry.LocalMachine.CreateSubKey(ConfigKey).SetValue("CheckUpdate", 0)
-        End If
+        Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey(ConfigKey)
+        If key.GetValue("CheckUpdate") Is Nothing Then key.SetValue("CheckUpdate", 0)
         Dim main As New frmMain
         main.Show()
         Application.DoEvents()
