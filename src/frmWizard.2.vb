@@ -66,6 +66,8 @@ Partial Public Class frmWizard
         GetTFTPdirectory()
         key = Registry.LocalMachine.OpenSubKey("SOFTWARE\PelmeNia\ts-config")
         bolFirstTimeRun = key Is Nothing OrElse key.GetValue("dhcp_check") Is Nothing
+        If Not bolFirstTimeRun Then intDHCPcheck = key.GetValue("dhcp_check")
+        bolInternalDHCP = intDHCPcheck = 2
         bolActivatedFirstTime = True
 
         Select Case WizardMode
@@ -111,6 +113,7 @@ Partial Public Class frmWizard
         Select Case intStep
             Case WizardStep.Intro
                 If chkCheckForUpdates.Checked Then intCheckForUpdates = 1 Else intCheckForUpdates = 0
+                bolCheckForUpdates = chkCheckForUpdates.Checked
                 WriteCheckUpdatesRegkey()
                 GoToStep(WizardStep.Menu)
 

@@ -28,14 +28,23 @@ Public Class WizardTests
     <Fact>
     Public Sub IntroShowsTheVersionAndStoresTheUpdateChoiceThatStartReads()
         ResetSettings("CheckUpdate", 1)
-        Dim wizard As frmWizard = StartWizard(Function(m) m.mstToolsClientPXE)
-        Assert.Equal("Version 2.10", wizard.lblVersion.Text)
-        Assert.True(wizard.chkCheckForUpdates.Checked)
-        wizard.chkCheckForUpdates.Checked = False
-        ClickNext(wizard)
-        Assert.True(wizard.pnlStepClient.Visible)
-        wizard.Close()
+        Dim main As frmMain = StartMain()
+        ' The second wizard of the same run shows, and stores again, the choice of the first.
+        For Each shown As Boolean In {True, False}
+            main.mstToolsClientPXE.PerformClick()
+            Application.DoEvents()
+            Dim wizard As frmWizard = OpenForms().OfType(Of frmWizard)().Single()
+            Assert.Equal("Version 2.10", wizard.lblVersion.Text)
+            Assert.Equal(shown, wizard.chkCheckForUpdates.Checked)
+            If shown Then wizard.chkCheckForUpdates.Checked = False
+            ClickNext(wizard)
+            Assert.True(wizard.pnlStepClient.Visible)
+            wizard.Close()
+        Next
+        main.Close()
+        Assert.Equal(0, Registry.LocalMachine.OpenSubKey(ConfigKey).GetValue("CheckUpdate"))
 
+        Globals.bolCheckForUpdates = True
         StartMain().Close()
         Assert.False(Globals.bolCheckForUpdates)
     End Sub
@@ -182,6 +191,14 @@ Public Class WizardTests
             Dim fixedAdapters = New ManagementObjectSearcher("SELECT * FROM Win32_NetworkAdapterConfiguration Where IPEnabled = True AND DHCPEnabled = False").Get().Cast(Of ManagementObject)()
             Assert.Contains("10.223.0.1", CType(fixedAdapters.First()("IPAddress"), String()))
         End If
+
+        ' A network client built later skips the DHCP step and keeps the built-in server.
+        wizard = StartWizard(Function(m) m.mstToolsClientPXE)
+        ClickNext(wizard, 8)
+        Assert.True(wizard.pnlStepTFTP.Visible)
+        ClickNext(wizard)
+        wizard.Close()
+        Assert.Equal(5, Registry.LocalMachine.OpenSubKey("SOFTWARE\TFTPD32").GetValue("Services"))
 
         ResetSettings()
         ConfigureDhcp(Function(w) w.radFirsttimeHaveDHCP).Close()
