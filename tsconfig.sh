@@ -12,6 +12,11 @@ run() {
     export PATH="$PWD/browser:$PATH"
     if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a -s "-screen 0 1024x768x24" "$@"; fi
 }
+# The program, under Xvfb with a window manager (openbox), which gives the active window the
+# Activated event that the wizard's first check runs in.
+start() {
+    if [ -n "$DISPLAY" ]; then run "$@"; else run bash -c 'openbox >/dev/null 2>&1 & sleep 1; exec "$@"' -- "$@"; fi
+}
 if [ "$1" = test ]; then
     dotnet build tests/tsconfig.Tests.vbproj -nologo -v q -o build/tests
     bash stubs/layout.sh build/tests
@@ -22,5 +27,5 @@ else
     dotnet build src/tsconfig.vbproj -nologo -v q -o build/app
     bash stubs/layout.sh build/app
     cd build/app
-    run mono tsconfig.exe
+    start mono tsconfig.exe
 fi
