@@ -50,9 +50,15 @@ Friend Module Ui
     ''' <summary>Opens the wizard from a main window menu item, and closes the main window.</summary>
     Friend Function StartWizard(ByVal menuItem As Func(Of frmMain, ToolStripMenuItem)) As frmWizard
         Dim main As frmMain = StartMain()
+        Dim wizard As frmWizard = OpenWizard(main, menuItem)
+        main.Close()
+        Return wizard
+    End Function
+
+    ''' <summary>Opens the wizard from a menu item of the given main window.</summary>
+    Friend Function OpenWizard(ByVal main As frmMain, ByVal menuItem As Func(Of frmMain, ToolStripMenuItem)) As frmWizard
         menuItem(main).PerformClick()
         Application.DoEvents()
-        main.Close()
         Return OpenForms().OfType(Of frmWizard)().Single()
     End Function
 

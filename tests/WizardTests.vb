@@ -31,9 +31,7 @@ Public Class WizardTests
         Dim main As frmMain = StartMain()
         ' The second wizard of the same run shows, and stores again, the choice of the first.
         For Each shown As Boolean In {True, False}
-            main.mstToolsClientPXE.PerformClick()
-            Application.DoEvents()
-            Dim wizard As frmWizard = OpenForms().OfType(Of frmWizard)().Single()
+            Dim wizard As frmWizard = OpenWizard(main, Function(m) m.mstToolsClientPXE)
             Assert.Equal("Version 2.10", wizard.lblVersion.Text)
             Assert.Equal(shown, wizard.chkCheckForUpdates.Checked)
             If shown Then wizard.chkCheckForUpdates.Checked = False
