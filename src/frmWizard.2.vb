@@ -160,6 +160,8 @@ Partial Public Class frmWizard
                     GoToStep(WizardStep.ISO)
                 ElseIf bolFirstTimeRun Then
                     GoToStep(WizardStep.DHCP)
+                ElseIf bolInternalDHCP And intNoOfValidAdapters > 1 Then
+                    GoToStep(WizardStep.NIC)
                 Else
                     GoToStep(WizardStep.TFTP)
                 End If
