@@ -36,10 +36,12 @@ Public Class frmMain
         Else
             bolCheckForUpdates = True
         End If
+        If Not Subkey Is Nothing Then Subkey.Close()
 
 L0:
         ' A failure in this block jumps to L1, leaving strAppdir unset so the startup folder is
-        ' used.
+        ' used. GoTo -1 ends the handling of an error in the first read, so that L1 can catch one.
+        On Error GoTo -1
         On Error GoTo L1
         Subkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\PelmeNia\ts-config")
         ' Parsed as (Subkey Is Nothing) = False, so this runs only when the key exists.
@@ -59,6 +61,7 @@ L0:
             If Not Subkey.GetValue("appdir") Is Nothing Then
                 strAppdir = Subkey.GetValue("appdir")
             End If
+            Subkey.Close()
         End If
 L1:
         On Error GoTo 0
@@ -151,9 +154,8 @@ L1:
         On Error GoTo -1
         Exit Sub
 L0:
-        ' GoTo -1 clears the caught error and leaves no handler active, so a failure in the
-        ' fallback is not caught here.
-        On Error GoTo -1
+        ' GoTo 0 turns the handler off, so a failure in the fallback is not caught here.
+        On Error GoTo 0
         System.Diagnostics.Process.Start("IExplore.exe", "http://pelmeNia.com")
 
     End Sub
@@ -192,7 +194,7 @@ L0:
         On Error GoTo -1
         Exit Sub
 L0:
-        On Error GoTo -1
+        On Error GoTo 0
         'This will not work in Windows 98 or 95. In those OSes, use this:
         System.Diagnostics.Process.Start("IExplore.exe", "http://pelmeNia.com")
     End Sub

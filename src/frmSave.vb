@@ -53,10 +53,12 @@ Public Class frmSave
                 MessageBox.Show("You do not have adminstrator privileges. This is required in order to run PelmeNia the first time.", "PelmeNia", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End
             End If
+            key.Close()
         End If
 failedCheck:
 
         'see if we have a saved path
+        On Error GoTo -1
         On Error GoTo gotAppDir
         ' If the key or the value is missing, strAppdir stays Nothing. A registry error jumps
         ' straight to gotAppDir.
@@ -65,6 +67,7 @@ failedCheck:
             If key.GetValue("appdir") Is Nothing = False Then
                 strAppdir = key.GetValue("appdir")
             End If
+            key.Close()
         End If
 
 gotAppDir:

@@ -82,6 +82,7 @@ Partial Public Class frmWizard
             key.SetValue("SaveSyslogFile", "")
 
             'DHCP sub-registry
+            key.Close()
             key = Registry.LocalMachine.OpenSubKey("SOFTWARE\TFTPD32\DHCP", True)
             If key Is Nothing Then
                 key = Registry.LocalMachine.CreateSubKey("SOFTWARE\TFTPD32\DHCP")
@@ -102,6 +103,7 @@ Partial Public Class frmWizard
             key.SetValue("AddOptionValue1", "")
             key.SetValue("AddOptionNumber2", 0)
             key.SetValue("AddOptionValue2", "")
+            key.Close()
 
         End If ' key is not nothing
         ' Keeps the success path from falling into the error handler.
@@ -188,7 +190,9 @@ cannotwrite:
         End If
 
 nexttry:
-        ' Re-arming the handler sends an error in the second lookup to the fallback.
+        ' Ending the handling of an error in the first lookup (GoTo -1) and re-arming the
+        ' handler sends an error in the second lookup to the fallback.
+        On Error GoTo -1
         On Error GoTo muchworse
         If strTFTPdir Is Nothing Then
             key = Registry.CurrentUser.OpenSubKey("SOFTWARE\PelmeNia\ts-config")

@@ -66,7 +66,7 @@ Partial Public Class frmWizard
     ''' The API returns 0 on failure. If the buffer is too small, it returns the size needed
     ''' including the terminator, and writes nothing useful.
     ''' </summary>
-    Declare Function GetShortPathName Lib "kernel32" Alias "GetShortPathNameA" (ByVal lpszLongPath As String, ByVal lpszShortPath As String, ByVal cchBuffer As Long) As Long
+    Declare Function GetShortPathName Lib "kernel32" Alias "GetShortPathNameA" (ByVal lpszLongPath As String, ByVal lpszShortPath As String, ByVal cchBuffer As Integer) As Integer
     ''' <summary>
     ''' These WithEvents fields sit outside the designer region, but they still take part in Handles
     ''' clauses. Assigning a different control to one of them moves its event handlers to that

@@ -65,15 +65,14 @@ Module wizardSupport
             MyReader.TextFieldType = FieldType.Delimited
             MyReader.SetDelimiters(";")
 
-            ' Skips intIndex rows, and a malformed row still counts toward the skip.
+            ' Skips intIndex rows. A malformed row is not in the combo, so it does not count.
             While Not MyReader.EndOfData And i < intIndex
                 Try
                     strCurrentRow = MyReader.ReadFields()
+                    i = i + 1
                 Catch ex As MalformedLineException
                     MsgBox("Error in file " & strFile & ", line: '" & ex.Message & "'is not valid and will be skipped.")
                 End Try
-
-                i = i + 1
             End While
 
             Try
@@ -158,11 +157,10 @@ Module wizardSupport
             While Not MyReader.EndOfData And i < intIndex
                 Try
                     strCurrentRow = MyReader.ReadFields()
+                    i = i + 1
                 Catch ex As MalformedLineException
                     MsgBox("Error in file " & strFile & ", line: '" & ex.Message & "'is not valid and will be skipped.")
                 End Try
-
-                i = i + 1
             End While
 
             Try

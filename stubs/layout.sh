@@ -6,15 +6,13 @@ set -e
 app=$(cd "$1" && pwd)
 stubs=$(cd "$(dirname "$0")" && pwd)
 mkdir -p "$app/data" "$app/mknbi" "$app/TFTP_root"
-# Shell runs these by relative paths with backslashes: Mono looks for a file of that literal name
-# in the current folder, then runs the one under the path with slashes.
 for tool in mksquash/mksqfs.exe mkisofs/mkisofs.exe perl/perl.exe diskwrite/DiskWrite.exe browser/IExplore.exe; do
     mkdir -p "$app/${tool%/*}"
     cp "$stubs/tools.sh" "$app/$tool"
 done
-for tool in 'mksquash\mksqfs.exe' 'mkisofs\mkisofs.exe' 'perl\perl.exe'; do
-    cp "$stubs/tools.sh" "$app/$tool"
-done
+# Shell runs perl by a relative path with backslashes: Mono looks for a file of that literal name
+# in the current folder, then runs the one under the path with slashes.
+cp "$stubs/tools.sh" "$app/perl\perl.exe"
 cp "$stubs/mknbi-linux" "$app/mknbi/mknbi-linux"
 echo "placeholder first32 loader" > "$app/mknbi/first32"
 # Placeholder client images: X server images (squashfs, so that mksquashfs appends to them), kernel, boot media.

@@ -18,6 +18,11 @@ Public Class MainWindowTests
         Registry.LocalMachine.OpenSubKey(ConfigKey, True).DeleteValue("appdir")
         StartMain().Close()
         Assert.Equal(Application.StartupPath, Globals.strAppdir)
+
+        ' A CheckUpdate that is no number fails both reads; the window still loads.
+        ResetSettings("appdir", "/srv/thinclients", "CheckUpdate", "no")
+        StartMain().Close()
+        Assert.Equal(Application.StartupPath, Globals.strAppdir)
     End Sub
 
     ''' <summary>Serves one request on loopback, as the proxy of the update check.</summary>
@@ -145,5 +150,19 @@ Public Class MainWindowTests
         main.Close()
         Assert.True(WaitForFile(AppFolder & "/browser.log"))
         Assert.Equal("http://pelmeNia.com", File.ReadAllText(AppFolder & "/browser.log").Trim())
+
+        ' With no browser at all, the menu item and the link report the error and return.
+        main = StartMain()
+        File.Move(AppFolder & "/browser/IExplore.exe", AppFolder & "/browser/IExplore.off")
+        Try
+            For Each click As Action In {Sub() main.PelmeNiaHompageToolStripMenuItem.PerformClick(),
+                                         Sub() CallPrivate(main.llbHomepage, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.llbHomepage.Links(0)))}
+                Dim clicked As Threading.Tasks.Task = Threading.Tasks.Task.Run(click)
+                Assert.Throws(Of AggregateException)(Function() clicked.Wait(10000))
+            Next
+        Finally
+            File.Move(AppFolder & "/browser/IExplore.off", AppFolder & "/browser/IExplore.exe")
+            main.Close()
+        End Try
     End Sub
 End Class

@@ -99,11 +99,15 @@ Public Class WizardTests
         wizard.radImageBoot.Checked = True
         ClickNext(wizard)
         wizard.radGraph800.Checked = True
+        wizard.radGraphThisDriver.Checked = True
+        wizard.cboGraphThisDriver.SelectedIndex = 1
         ClickNext(wizard, 4)
         Assert.True(wizard.pnlStepISO.Visible)
         Answer(target)
         wizard.cmdISOChoose.PerformClick()
         Assert.Equal(target, wizard.txtISOChoose.Text)
+        ' The file dialog may leave the current folder at the chosen file's.
+        Environment.CurrentDirectory = Path.GetDirectoryName(target)
         ClickNext(wizard)
         Assert.True(wizard.pnlStepFinished.Visible)
         wizard.Close()
@@ -114,6 +118,7 @@ Public Class WizardTests
         Assert.Contains("placeholder boot image 12", iso)
         Dim initrd As String = ReadInitrd(target)
         Assert.Contains("SCREEN_RESOLUTION=""800x600""", initrd)
+        Assert.Contains("X_DRIVER_NAME=""radeon""", initrd)
         Assert.Contains("drivers/e100.ko", initrd)
     End Sub
 
