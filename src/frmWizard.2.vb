@@ -204,7 +204,7 @@ Partial Public Class frmWizard
                 End If
                 If bolInternalDHCP Then
                     If intNoOfValidAdapters > 1 Then strTFTPSelectedAdapter = Adapters(cboNIC.SelectedIndex) Else strTFTPSelectedAdapter = Adapters(0)
-                    AddIP(strTFTPSelectedAdapter, strHubbaIP, strHubbaMask)
+                    AddIP(strTFTPSelectedAdapter, strTFTPServerIP, strTFTPServerMask)
                 End If
                 SetTFTPD32Regkeys(bolInternalDHCP)
                 If HasTFTPD32() Then

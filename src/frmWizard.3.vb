@@ -1050,7 +1050,7 @@ Partial Public Class frmWizard
         Me.txtNetClientGateway.Name = "txtNetClientGateway"
         Me.txtNetClientGateway.Size = New System.Drawing.Size(100, 20)
         Me.txtNetClientGateway.TabIndex = 4
-        Me.txtNetClientGateway.Text = strHubbaIP
+        Me.txtNetClientGateway.Text = strTFTPServerIP
         '
         'txtNetClientMask
         '

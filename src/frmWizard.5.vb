@@ -24,8 +24,8 @@ Partial Public Class frmWizard
     ''' Fixed address and mask added to the chosen adapter. The boot service is also told to listen
     ''' on this address through LocalIP.
     ''' </summary>
-    Private Const strHubbaIP As String = "10.223.0.1"
-    Private Const strHubbaMask As String = "255.255.0.0"
+    Private Const strTFTPServerIP As String = "10.223.0.1"
+    Private Const strTFTPServerMask As String = "255.255.0.0"
 
     ''' <summary>
     ''' Passed to ServiceController, which accepts either a service name or a display name.
@@ -65,9 +65,9 @@ Partial Public Class frmWizard
             key.SetValue("Beep", 0)
             key.SetValue("VirtualRoot", 0)
             If intNoOfValidAdapters = 1 Then
-                key.SetValue("LocalIP", strHubbaIP)
+                key.SetValue("LocalIP", strTFTPServerIP)
             Else
-                key.SetValue("LocalIP", strHubbaIP)
+                key.SetValue("LocalIP", strTFTPServerIP)
             End If
 
             If bolDHCP = True Then
@@ -424,7 +424,7 @@ hell:
             Else
                 adapter = strTFTPSelectedAdapter
             End If
-            AddIP(adapter, strHubbaIP, strHubbaMask)
+            AddIP(adapter, strTFTPServerIP, strTFTPServerMask)
             Debugger.Break()
         Else
             MessageBox.Show("You must select a NIC")
