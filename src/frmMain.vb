@@ -78,7 +78,7 @@ L1:
         Dim strSearchDir As String
         If bolCheckForUpdates = True Then
             ' "2.10" becomes "210", giving .../update/210/version.txt.
-            strSearchDir = "2.10".Replace(".", "")
+            strSearchDir = strVersion.Replace(".", "")
             CheckForUpdate("http://pelmenia.com/update/" & strSearchDir & "/version.txt")
         End If
 

@@ -328,7 +328,7 @@ Partial Public Class frmWizard
 		End If
 		
 		If radGraphThisDriver.Checked Then
-			Print(1, "X_DRIVER_NAME=""" & wizardSupport.LookupFile(cboGraphThisDriver.SelectedIndex, strAppdir & "\Graphics20.ats") & """" & vbLf)
+			Print(1, "X_DRIVER_NAME=""" & wizardSupport.LookupFile(cboGraphThisDriver.SelectedIndex, strAppdir & "\" & GraphicsAdaptersA) & """" & vbLf)
 		End If
 		
 		If chkMiscFlippedFix.Checked Then Print(1, "X_DRIVER_OPTION1=" & strShellEscape & "XaaNoMono8x8PatternFillRect" & strShellEscape & vbLf)

@@ -477,14 +477,14 @@ hell:
         ' same file set.
         If chkOld.Checked Then
             'switch to file10
-            SelectedGraphicsAdaptersFile = "Graphics10.ats"
-            SelectedNicAdaptersFile = "Nic10.ats"
-            SelectedSoundAdaptersFile = "Sound10.ats"
+            SelectedGraphicsAdaptersFile = GraphicsAdaptersB
+            SelectedNicAdaptersFile = NicAdaptersB
+            SelectedSoundAdaptersFile = SoundAdaptersB
         Else
             'normal
-            SelectedGraphicsAdaptersFile = "Graphics20.ats"
-            SelectedNicAdaptersFile = "Nic20.ats"
-            SelectedSoundAdaptersFile = "Sound20.ats"
+            SelectedGraphicsAdaptersFile = GraphicsAdaptersA
+            SelectedNicAdaptersFile = NicAdaptersA
+            SelectedSoundAdaptersFile = SoundAdaptersA
         End If
     End Sub
 End Class
