@@ -70,7 +70,6 @@ Module Updater
             fileReq.Method = "GET"
             Dim fileResp As HttpWebResponse = fileReq.GetResponse()
             Dim lastModified As DateTime = fileResp.LastModified
-            Dim contentLength As Integer = fileResp.ContentLength
             fileResp.Close()
             Return lastModified
         Catch ex As Exception
