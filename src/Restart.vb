@@ -7,9 +7,9 @@ Module Restart
     ''' Without Pack:=1 the Long would be aligned to offset 8 and shift the layout.
     ''' </summary>
     <StructLayout(LayoutKind.Sequential, Pack:=1)> _
-    Friend Structure Luid
+    Friend Structure TokenPrivileges
         Dim Count As Integer
-        Dim a As Long
+        Dim Luid As Long
         Dim Attr As Integer
     End Structure
 
@@ -30,7 +30,7 @@ Module Restart
     Public Declare Auto Function OpenProcessToken Lib "advapi32.dll" (ByVal h As IntPtr, _
     ByVal acc As Integer, ByRef phtok As IntPtr) As Boolean
     Friend Declare Auto Function LookupPrivilegeValue Lib "advapi32.dll" (ByVal host As String, ByVal name As String, ByRef pluid As Long) As Boolean
-    Friend Declare Function AdjustTokenPrivileges Lib "advapi32.dll" (ByVal htok As IntPtr, ByVal disall As Boolean, ByRef newst As Luid, ByVal len As Integer, ByVal prev As IntPtr, ByVal relen As IntPtr) As Boolean
+    Friend Declare Function AdjustTokenPrivileges Lib "advapi32.dll" (ByVal htok As IntPtr, ByVal disall As Boolean, ByRef newst As TokenPrivileges, ByVal len As Integer, ByVal prev As IntPtr, ByVal relen As IntPtr) As Boolean
     Friend Declare Function ExitWindowsEx Lib "user32.dll" (ByVal flg As Integer, ByVal rea As Integer) As Boolean
 
     ''' <summary>
@@ -38,20 +38,20 @@ Module Restart
     ''' allowed to log off or restart.
     ''' </summary>
     Private Sub DoExitWindows(ByVal flg As Integer)
-        Dim tokhdl As IntPtr
-        Dim tmp As IntPtr = IntPtr.Zero
-        Dim tokpriv As Luid
-        tokhdl = GetCurrentProcess()
-        OpenProcessToken(tokhdl, TOKEN_ADJUST_PRIVILEGES Or TOKEN_QUERY, tmp)
+        Dim prochdl As IntPtr
+        Dim tokhdl As IntPtr = IntPtr.Zero
+        Dim tokpriv As TokenPrivileges
+        prochdl = GetCurrentProcess()
+        OpenProcessToken(prochdl, TOKEN_ADJUST_PRIVILEGES Or TOKEN_QUERY, tokhdl)
         tokpriv.Count = 1
-        tokpriv.a = 0
+        tokpriv.Luid = 0
         tokpriv.Attr = SE_PRIVILEGE_ENABLED
         ' A null host looks the name up on the local system. The LUID is written straight into
-        ' tokpriv.a.
-        LookupPrivilegeValue(vbNullString, SE_SHUTDOWN_NAME, tokpriv.a)
+        ' tokpriv.Luid.
+        LookupPrivilegeValue(vbNullString, SE_SHUTDOWN_NAME, tokpriv.Luid)
         ' False keeps the other privileges as they are. A zero length and null pointers mean the
         ' previous state is not returned.
-        AdjustTokenPrivileges(tmp, False, tokpriv, 0, IntPtr.Zero, IntPtr.Zero)
+        AdjustTokenPrivileges(tokhdl, False, tokpriv, 0, IntPtr.Zero, IntPtr.Zero)
         ExitWindowsEx(flg, 0)
     End Sub
 
