@@ -459,8 +459,8 @@ errHandler:
 	Private Function PortInUse(ByVal PortNumber As Integer) As Boolean
 		On Error Resume Next
 		
-		Dim No
-		No = CreateObject("MSWinsock.Winsock.1")
+		Dim objWinsock
+		objWinsock = CreateObject("MSWinsock.Winsock.1")
 		If Err.Number > 0 Then
 			Err.Raise(30000, , "Could not create winsock object")
 			PortInUse = True
@@ -469,12 +469,12 @@ errHandler:
 		
 		Err.Clear()
 		
-		No.LocalPort = PortNumber
-		No.Listen()
+		objWinsock.LocalPort = PortNumber
+		objWinsock.Listen()
 		
 		PortInUse = Err.Number = 10048
-		No.Close()
-		No = Nothing
+		objWinsock.Close()
+		objWinsock = Nothing
 	End Function
 	
 	Private Function UDPPortInUse(ByVal intPort As Integer) As Boolean
